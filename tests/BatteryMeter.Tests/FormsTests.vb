@@ -105,6 +105,9 @@ Public Class FormsTests
         My.MyProject.Forms.FRM_Notify = Nothing
         Battery("Offline", "0.57")
         Tick(Main)
+        ' Mono plays a sound later on a pool thread: see what Audio was handed.
+        Dim Player As Media.SoundPlayer = GetType(Microsoft.VisualBasic.Devices.Audio).GetField("m_Player", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(My.MyProject.Computer.Audio)
+        Assert.Equal(My.Settings.SoundFile, Player.SoundLocation)
         Dim Notice As FRM_Notify = My.MyProject.Forms.FRM_Notify
         Assert.True(Notice.Visible)
         Assert.True(Notice.TopMost)

@@ -103,7 +103,12 @@ Public Class MainTests
 
     <Fact>
     Public Sub TrayClickMenusAndButtonsShowAndHideTheWindow()
-        Dim Main As FRM_Main = LoadMain()
+        ' Its own window, never disposed: as ShowInTaskbar changes, Mono makes the window anew and
+        ' leaves the old one on screen, and the old one's paints would throw once this is disposed.
+        NewMain()
+        Dim Main As New FRM_Main
+        Main.Show()
+        CheckLoad()
         Part(Of Button)(Main, "BTN_Close").PerformClick()
         Assert.False(Main.Visible)
         Invoke(Main, "notifyIcon1_MouseClick", Nothing, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
@@ -120,6 +125,8 @@ Public Class MainTests
         Main.ShowWindowToolStripMenuItem.PerformClick()
         Main.MENU_MinimizeToTray.PerformClick()
         Assert.False(Main.Visible)
+        Part(Of Timer)(Main, "PWR_TIMER").Stop()
+        Part(Of NotifyIcon)(Main, "notifyIcon1").Visible = False
     End Sub
 
     <Fact>
