@@ -8,6 +8,8 @@ Partial Class FRM_Main
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
+                ' Mono's NotifyIcon(IContainer) does not join components; left to its finalizer, it spins at exit.
+                notifyIcon1.Dispose()
             End If
         Finally
             MyBase.Dispose(disposing)

@@ -7,6 +7,8 @@ Public Class MainTests
         Dim Main As FRM_Main = NewMain()
         Dim Icon As NotifyIcon = Part(Of NotifyIcon)(Main, "notifyIcon1")
         Dim InTaskbar As Boolean = True
+        Dim IconShown As Boolean = False
+        Dim IconWidth As Integer = 0
         Dim Started As Form = Nothing
         Dim Timer As New Timer With {.Interval = 200}
         ' Once the program's own timer has set the tray text, the program is up: end it as Exit does.
@@ -14,6 +16,8 @@ Public Class MainTests
                                    If Icon.Text = "Battery Meter v1.0" Then Return
                                    Timer.Stop()
                                    InTaskbar = Main.ShowInTaskbar
+                                   IconShown = Icon.Visible
+                                   IconWidth = Icon.Icon.Width
                                    Started = Part(Of Form)(My.MyProject.Application, "MainForm")
                                    Main.Dispose()
                                End Sub
@@ -22,9 +26,9 @@ Public Class MainTests
         CheckLoad()
         Assert.Same(Main, Started)
         Assert.True(Main.IsDisposed)
-        Assert.True(Icon.Visible)
+        Assert.True(IconShown)
         Assert.False(InTaskbar)
-        Assert.Equal(38, Icon.Icon.Width)
+        Assert.Equal(38, IconWidth)
     End Sub
 
     <Fact>
@@ -145,10 +149,13 @@ Public Class MainTests
     <Fact>
     Public Sub ExitAsksAndEndsOnYes()
         Dim Main As FRM_Main = LoadMain()
+        Dim IconDisposed As Boolean = False
+        AddHandler Part(Of NotifyIcon)(Main, "notifyIcon1").Disposed, Sub() IconDisposed = True
         WhileModal(Sub() Main.ExitToolStripMenuItem.PerformClick(), Sub() Answer("Exit", "No"))
         Assert.False(Main.IsDisposed)
         WhileModal(Sub() Main.ExitToolStripMenuItem.PerformClick(), Sub() Answer("Exit", "Yes"))
         Assert.True(Main.IsDisposed)
+        Assert.True(IconDisposed)
         Main = LoadMain()
         WhileModal(Sub() Main.MENU_Exit.PerformClick(), Sub() Answer("Exit", "Yes"))
         Assert.True(Main.IsDisposed)
