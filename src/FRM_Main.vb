@@ -23,6 +23,7 @@ Public Class FRM_Main
     ''' four-point band.
     ''' </summary>
     Private Sub SetPowerMeter(ByVal Percent As Integer)
+        Dim OldImage As Image = Me.IMG_BatteryStat.Image
         '' Set the Power Meter icon
         Select Case Percent
             Case 1, 2
@@ -84,12 +85,15 @@ Public Class FRM_Main
             Case Else
                 Me.IMG_BatteryStat.Image = Image.FromFile("Images\00.png")
         End Select
+        ' A picture is read at every tick, so the one it replaces is freed.
+        If OldImage IsNot Nothing Then OldImage.Dispose()
     End Sub
     ''' <summary>
     ''' Sets the tray icon by ten-point bands, with the file named for the band's top. A percent
     ''' outside 0 to 100 matches no case and leaves the icon as it was.
     ''' </summary>
     Private Sub SetIcon(ByVal Percent As Integer)
+        Dim OldIcon As Icon = notifyIcon1.Icon
         Select Case Percent
             Case 0, 1, 2, 3, 4, 5, 6, 7, 8, 9, 10
                 If SystemInformation.PowerStatus.PowerLineStatus = PowerLineStatus.Offline Then
@@ -173,6 +177,8 @@ Public Class FRM_Main
                     notifyIcon1.Icon = New Icon("Icons\BM.ico")
                 End If
         End Select
+        ' An icon is made at every tick, so the one it replaces is freed.
+        If notifyIcon1.Icon IsNot OldIcon Then OldIcon.Dispose()
     End Sub
     Private Sub RefreshStatus()
         ' BatteryLifePercent is a fraction from 0 to 1. Int floors the scaled value, so 0.57
@@ -230,10 +236,10 @@ Public Class FRM_Main
         ' BatteryLifeRemaining is in seconds and is -1 when Windows has no estimate, as when
         ' charging.
         If Remaining > 0 Then
-            ' Assigning a Double to an Integer rounds half to even. Example: 5430 s gives 90.5, so
+            ' Int floors the minutes as the hours are floored. Example: 5430 s gives 90.5, so
             ' x = 90, R = 30 and the hours are Int(5430 / 3600) = 1, shown as " 1 Hrs  30Min". Str
             ' adds the leading space.
-            x = Remaining / 60
+            x = Int(Remaining / 60)
             Math.DivRem(x, 60, R)
             LBL_Time.Text = Str(Int((Remaining / 60) / 60)) & " Hrs " & Str(R) & "Min"
         Else
@@ -242,7 +248,7 @@ Public Class FRM_Main
 
 
         If SystemInformation.PowerStatus.PowerLineStatus = PowerLineStatus.Offline Then
-            If ((Int((Remaining / 60) / 60) <= 0) And (Math.DivRem(x, 60, R) < 0)) Then
+            If ((Int((Remaining / 60) / 60) <= 0) And (Remaining <= 0)) Then
                 notifyIcon1.Text = (SystemInformation.PowerStatus.BatteryLifePercent * 100).ToString & "% Remaining"
             Else
                 ' NotifyIcon.Text throws for text longer than 63 characters, so any wording added
@@ -259,12 +265,12 @@ Public Class FRM_Main
             ' This is an exact match on the floored percent, so the notice fires only on a tick
             ' that sees that level. NotifyTag then stops it repeating; this class never clears it.
             If Int((SystemInformation.PowerStatus.BatteryLifePercent * 100)) = My.Settings.NotifyPercentage Then
-                ' With Status_Notify on, one of the two branches shows the form whether on battery
-                ' or not. Status_NotifyOnbattery only decides which branch runs.
+                ' With Status_Notify on, the first branch shows the form on battery when
+                ' Status_NotifyOnbattery is set, and the second on any power when it is not.
                 If Not NotifyTag And My.Settings.Status_NotifyOnbattery And My.Settings.Status_Notify And SystemInformation.PowerStatus.PowerLineStatus = PowerLineStatus.Offline Then
                     FRM_Notify.Show()
                     NotifyTag = True
-                ElseIf Not NotifyTag And My.Settings.Status_Notify = True Then
+                ElseIf Not NotifyTag And My.Settings.Status_Notify = True And Not My.Settings.Status_NotifyOnbattery Then
                     FRM_Notify.Show()
                     NotifyTag = True
                 End If

@@ -9,8 +9,8 @@ Public Class FRM_Options
         My.Settings.SoundFile = TXT_SoundFile.Text
         My.Settings.PlaySystemSound = RAD_SystemSound.Checked
         My.Settings.AutoShutdown = CHK_AutoShutDown.Checked
-        ' The TextChanged handler keeps this text between 0 and 60.
-        My.Settings.ShutdownDelay = Int(TXT_ShutdownDelay.Text)
+        ' The TextChanged handler keeps this text between 0 and 60; Val reads empty text as 0.
+        My.Settings.ShutdownDelay = Int(Val(TXT_ShutdownDelay.Text))
         My.Settings.ShutdownEvent = COM_Shutdown.SelectedItem
         My.Settings.ShutdownPercent = Convert.ToInt32(ShutdownPercent.Value)
         My.Settings.Save()
@@ -126,8 +126,9 @@ Public Class FRM_Options
     End Sub
 
     Private Sub BTN_SoundFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_SoundFile.Click
-        OFD.ShowDialog()
-        TXT_SoundFile.Text = OFD.FileName
+        If OFD.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            TXT_SoundFile.Text = OFD.FileName
+        End If
     End Sub
 
     Private Sub RAD_CustomSound_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RAD_CustomSound.CheckedChanged
@@ -143,14 +144,15 @@ Public Class FRM_Options
     End Sub
 
     ''' <summary>
-    ''' Empty text is let through so the box can be cleared while typing. Setting Text raises this
-    ''' handler again, and that second pass finds the value in range, e.g. 75 becomes "60".
+    ''' Empty text is let through so the box can be cleared while typing, and Val reads text that
+    ''' is not yet a number, such as a lone minus sign, as 0. Setting Text raises this handler
+    ''' again, and that second pass finds the value in range, e.g. 75 becomes "60".
     ''' </summary>
     Private Sub TXT_ShutdownDelay_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TXT_ShutdownDelay.TextChanged
         If TXT_ShutdownDelay.Text <> "" Then
-            If Int(TXT_ShutdownDelay.Text) > 60 Then
+            If Int(Val(TXT_ShutdownDelay.Text)) > 60 Then
                 TXT_ShutdownDelay.Text = "60"
-            ElseIf Int(TXT_ShutdownDelay.Text) < 0 Then
+            ElseIf Int(Val(TXT_ShutdownDelay.Text)) < 0 Then
                 TXT_ShutdownDelay.Text = "0"
             End If
         End If

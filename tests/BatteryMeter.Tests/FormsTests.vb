@@ -64,6 +64,18 @@ Public Class FormsTests
                    End Sub)
         Assert.Equal("0", Shown)
         Assert.Equal(60, New My.MySettings().ShutdownDelay)
+
+        ' Typing passes through a lone minus sign or a letter, a cleared delay saves as 0, and a
+        ' cancelled sound file dialog keeps the sound.
+        Dim Typed As New FRM_Options
+        Typed.Show()
+        WhileModal(Sub() Part(Of Button)(Typed, "BTN_SoundFile").PerformClick(), Sub() Answer("Select a sound file", "Cancel"))
+        For Each Typing As String In {"-", "a", ""}
+            Typed.TXT_ShutdownDelay.Text = Typing
+        Next
+        Part(Of Button)(Typed, "BTN_OK").PerformClick()
+        Assert.Equal(0, New My.MySettings().ShutdownDelay)
+        Assert.Equal("alarm.wav", New My.MySettings().SoundFile)
     End Sub
 
     <Fact>
@@ -119,12 +131,15 @@ Public Class FormsTests
     End Sub
 
     <Fact>
-    Public Sub NoticeOnBatteryOnlyStillShowsWhenNotifyIsOn()
+    Public Sub NoticeOnBatteryOnlyWaitsForBattery()
         Dim Main As FRM_Main = LoadMain()
         Settings(57, 10, "Hibernate", 20)
         My.Settings.Status_NotifyOnbattery = True
         My.MyProject.Forms.FRM_Notify = Nothing
         Battery("Online", "0.575")
+        Tick(Main)
+        Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(Window) TypeOf Window Is FRM_Notify)
+        Battery("Offline", "0.575")
         Tick(Main)
         Assert.True(My.MyProject.Forms.FRM_Notify.Visible)
         My.MyProject.Forms.FRM_Notify = Nothing

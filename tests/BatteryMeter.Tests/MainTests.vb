@@ -45,6 +45,15 @@ Public Class MainTests
         Assert.Equal(38, Icon.Icon.Width)
         Assert.Equal(" 1 Hrs  30Min ( 57% )", Icon.Text)
 
+        ' Each tick frees the meter and icon it replaces; with no time left on battery, the tray shows the percent.
+        Dim OldMeter As Image = Main.IMG_BatteryStat.Image
+        Dim OldIcon As Icon = Icon.Icon
+        Battery("Offline", "0.57", -1)
+        Tick(Main)
+        Assert.Throws(Of ArgumentException)(Function() OldMeter.Width)
+        Assert.Throws(Of ObjectDisposedException)(Function() OldIcon.ToBitmap())
+        Assert.Equal("57% Remaining", Icon.Text)
+
         Battery("Online", "0.57", -1)
         Tick(Main)
         Assert.Equal("Not Available", Part(Of Label)(Main, "LBL_Time").Text)
