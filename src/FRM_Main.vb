@@ -248,7 +248,7 @@ Public Class FRM_Main
 
 
         If SystemInformation.PowerStatus.PowerLineStatus = PowerLineStatus.Offline Then
-            If ((Int((Remaining / 60) / 60) <= 0) And (Remaining <= 0)) Then
+            If Remaining <= 0 Then
                 notifyIcon1.Text = (SystemInformation.PowerStatus.BatteryLifePercent * 100).ToString & "% Remaining"
             Else
                 ' NotifyIcon.Text throws for text longer than 63 characters, so any wording added
