@@ -337,13 +337,11 @@ Public Class FRM_Main
         If e.Button = MouseButtons.Left Then
             If Me.Visible = True Then
                 Me.Visible = False
-                ' 0 and 1 convert to False and True.
-                ShowInTaskbar = 0
+                ShowInTaskbar = False
                 Me.WindowState = FormWindowState.Minimized
             Else
                 Me.Visible = True
-                ' 1 converts to True.
-                ShowInTaskbar = 1
+                ShowInTaskbar = True
                 Me.WindowState = FormWindowState.Normal
             End If
         End If
@@ -370,11 +368,11 @@ Public Class FRM_Main
     Private Sub ShowWindowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowWindowToolStripMenuItem.Click
         If Me.Visible = True Then
             Me.Visible = False
-            ShowInTaskbar = 0
+            ShowInTaskbar = False
             Me.WindowState = FormWindowState.Minimized
         Else
             Me.Visible = True
-            ShowInTaskbar = 1
+            ShowInTaskbar = True
             Me.WindowState = FormWindowState.Normal
         End If
     End Sub
