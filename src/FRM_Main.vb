@@ -9,14 +9,14 @@ Public Class FRM_Main
     Dim Offline As Boolean = False
     Dim LowBattery As Boolean = False
     ''' <summary>
-    ''' R holds the minutes left over after whole hours. It is shared between the window label and
-    ''' the tray text.
+    ''' Minutes holds the minutes left over after whole hours. It is shared between the window
+    ''' label and the tray text.
     ''' </summary>
-    Dim R As Integer
+    Dim Minutes As Integer
     ''' <summary>
-    ''' x holds the whole minutes of remaining time.
+    ''' TotalMinutes holds the whole minutes of remaining time.
     ''' </summary>
-    Dim x As Integer
+    Dim TotalMinutes As Integer
 
     ''' <summary>
     ''' Sets the meter picture from the whole-number percent. Each file is named for the top of its
@@ -237,11 +237,11 @@ Public Class FRM_Main
         ' charging.
         If Remaining > 0 Then
             ' Int floors the minutes as the hours are floored. Example: 5430 s gives 90.5, so
-            ' x = 90, R = 30 and the hours are Int(5430 / 3600) = 1, shown as " 1 Hrs  30Min". Str
-            ' adds the leading space.
-            x = Int(Remaining / 60)
-            Math.DivRem(x, 60, R)
-            LBL_Time.Text = Str(Int((Remaining / 60) / 60)) & " Hrs " & Str(R) & "Min"
+            ' TotalMinutes = 90, Minutes = 30 and the hours are Int(5430 / 3600) = 1, shown as
+            ' " 1 Hrs  30Min". Str adds the leading space.
+            TotalMinutes = Int(Remaining / 60)
+            Math.DivRem(TotalMinutes, 60, Minutes)
+            LBL_Time.Text = Str(Int((Remaining / 60) / 60)) & " Hrs " & Str(Minutes) & "Min"
         Else
             LBL_Time.Text = "Not Available"
         End If
@@ -253,7 +253,7 @@ Public Class FRM_Main
             Else
                 ' NotifyIcon.Text throws for text longer than 63 characters, so any wording added
                 ' here must keep the whole string under that.
-                notifyIcon1.Text = Str(Int((Remaining / 60) / 60)) & " Hrs " & Str(R) & "Min ( " & (SystemInformation.PowerStatus.BatteryLifePercent * 100).ToString & "% )"
+                notifyIcon1.Text = Str(Int((Remaining / 60) / 60)) & " Hrs " & Str(Minutes) & "Min ( " & (SystemInformation.PowerStatus.BatteryLifePercent * 100).ToString & "% )"
             End If
         Else
             notifyIcon1.Text = "Power Is Online ( " & (SystemInformation.PowerStatus.BatteryLifePercent * 100).ToString & "% )"
