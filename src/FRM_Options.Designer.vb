@@ -31,7 +31,7 @@ Partial Class FRM_Options
         Me.CHK_Notify = New System.Windows.Forms.CheckBox
         Me.BTN_OK = New System.Windows.Forms.Button
         Me.CHK_Autostart = New System.Windows.Forms.CheckBox
-        Me.button2 = New System.Windows.Forms.Button
+        Me.BTN_Cancel = New System.Windows.Forms.Button
         Me.groupBox1 = New System.Windows.Forms.GroupBox
         Me.GRP_Sound = New System.Windows.Forms.GroupBox
         Me.BTN_SoundFile = New System.Windows.Forms.Button
@@ -140,18 +140,18 @@ Partial Class FRM_Options
         Me.CHK_Autostart.Text = "Load On Startup"
         Me.CHK_Autostart.UseVisualStyleBackColor = True
         '
-        'button2
+        'BTN_Cancel
         '
-        Me.button2.BackgroundImage = My.Resources.Resources.Blue_Normal
-        Me.button2.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.button2.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.button2.ForeColor = System.Drawing.SystemColors.HotTrack
-        Me.button2.Location = New System.Drawing.Point(242, 397)
-        Me.button2.Name = "button2"
-        Me.button2.Size = New System.Drawing.Size(75, 23)
-        Me.button2.TabIndex = 4
-        Me.button2.Text = "Cancel"
-        Me.button2.UseVisualStyleBackColor = True
+        Me.BTN_Cancel.BackgroundImage = My.Resources.Resources.Blue_Normal
+        Me.BTN_Cancel.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.BTN_Cancel.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.BTN_Cancel.ForeColor = System.Drawing.SystemColors.HotTrack
+        Me.BTN_Cancel.Location = New System.Drawing.Point(242, 397)
+        Me.BTN_Cancel.Name = "BTN_Cancel"
+        Me.BTN_Cancel.Size = New System.Drawing.Size(75, 23)
+        Me.BTN_Cancel.TabIndex = 4
+        Me.BTN_Cancel.Text = "Cancel"
+        Me.BTN_Cancel.UseVisualStyleBackColor = True
         '
         'groupBox1
         '
@@ -326,7 +326,7 @@ Partial Class FRM_Options
         Me.Controls.Add(Me.GRP_Sound)
         Me.Controls.Add(Me.groupBox2)
         Me.Controls.Add(Me.BTN_OK)
-        Me.Controls.Add(Me.button2)
+        Me.Controls.Add(Me.BTN_Cancel)
         Me.Controls.Add(Me.groupBox1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
@@ -355,7 +355,7 @@ Partial Class FRM_Options
     Private WithEvents CHK_Notify As System.Windows.Forms.CheckBox
     Private WithEvents BTN_OK As System.Windows.Forms.Button
     Private WithEvents CHK_Autostart As System.Windows.Forms.CheckBox
-    Private WithEvents button2 As System.Windows.Forms.Button
+    Private WithEvents BTN_Cancel As System.Windows.Forms.Button
     Private WithEvents groupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents CHK_PlaySound As System.Windows.Forms.CheckBox
     Friend WithEvents GRP_Sound As System.Windows.Forms.GroupBox

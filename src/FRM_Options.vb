@@ -82,22 +82,22 @@ Public Class FRM_Options
         TXT_ShutdownDelay.Text = My.Settings.ShutdownDelay
     End Sub
 
-    Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
+    Private Sub BTN_Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTN_Cancel.Click
         Me.Close()
     End Sub
 
-    Private Sub button2_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles button2.MouseDown
+    Private Sub BTN_Cancel_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BTN_Cancel.MouseDown
         ' These images are read from a path relative to the working directory, not from the
         ' embedded resources the designer uses.
-        button2.BackgroundImage = Image.FromFile("Images\Blue_Click.png")
+        BTN_Cancel.BackgroundImage = Image.FromFile("Images\Blue_Click.png")
     End Sub
 
-    Private Sub button2_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles button2.MouseEnter
-        button2.BackgroundImage = Image.FromFile("Images\Blue_Focus.png")
+    Private Sub BTN_Cancel_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTN_Cancel.MouseEnter
+        BTN_Cancel.BackgroundImage = Image.FromFile("Images\Blue_Focus.png")
     End Sub
 
-    Private Sub button2_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles button2.MouseLeave
-        button2.BackgroundImage = Image.FromFile("Images\Blue_Normal.png")
+    Private Sub BTN_Cancel_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles BTN_Cancel.MouseLeave
+        BTN_Cancel.BackgroundImage = Image.FromFile("Images\Blue_Normal.png")
     End Sub
 
     Private Sub BTN_OK_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BTN_OK.MouseDown

@@ -60,7 +60,7 @@ Public Class FormsTests
                        Dim Options As FRM_Options = My.MyProject.Forms.FRM_Options
                        Options.TXT_ShutdownDelay.Text = "-3"
                        Shown = Options.TXT_ShutdownDelay.Text
-                       Part(Of Button)(Options, "button2").PerformClick()
+                       Part(Of Button)(Options, "BTN_Cancel").PerformClick()
                    End Sub)
         Assert.Equal("0", Shown)
         Assert.Equal(60, New My.MySettings().ShutdownDelay)
@@ -84,7 +84,7 @@ Public Class FormsTests
         Battery("Online", "0.9")
         Settings(30, 10, "", 20)
         WhileModal(Sub() My.MyProject.Forms.FRM_Options.ShowDialog(),
-                   Sub() Part(Of Button)(My.MyProject.Forms.FRM_Options, "button2").PerformClick())
+                   Sub() Part(Of Button)(My.MyProject.Forms.FRM_Options, "BTN_Cancel").PerformClick())
         Assert.Equal("Hibernate", New My.MySettings().ShutdownEvent)
     End Sub
 
