@@ -19,26 +19,26 @@ Public Class FRM_Options
         FRM_Main.ShutdownFlag = False
         If CHK_Autostart.Checked Then
             ' GetValue returns the "NA" default when the value is absent, so the entry is written
-            ' only then and an existing one is left as it is. s(0) is the path this program was
-            ' started with.
+            ' only then and an existing one is left as it is. Args(0) is the path this program
+            ' was started with.
             If Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Battery Meter", "NA") = "NA" Then
-                Dim s() As String = Environment.GetCommandLineArgs
-                Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Battery Meter", s(0))
+                Dim Args() As String = Environment.GetCommandLineArgs
+                Registry.SetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Battery Meter", Args(0))
             End If
         Else
             ' The value is removed only when it exists, because DeleteValue throws for a missing
             ' name.
             If Not (Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Windows\CurrentVersion\Run", "Battery Meter", "NA")).Equals("NA") Then
-                Dim R As Microsoft.Win32.RegistryKey
+                Dim Key As Microsoft.Win32.RegistryKey
                 ' Each level is opened writable because DeleteValue needs write access on the Run
                 ' key.
-                R = Registry.CurrentUser.OpenSubKey("Software", True)
-                R = R.OpenSubKey("Microsoft", True)
-                R = R.OpenSubKey("Windows", True)
-                R = R.OpenSubKey("CurrentVersion", True)
-                R = R.OpenSubKey("Run", True)
-                R.DeleteValue("Battery Meter")
-                R.Close()
+                Key = Registry.CurrentUser.OpenSubKey("Software", True)
+                Key = Key.OpenSubKey("Microsoft", True)
+                Key = Key.OpenSubKey("Windows", True)
+                Key = Key.OpenSubKey("CurrentVersion", True)
+                Key = Key.OpenSubKey("Run", True)
+                Key.DeleteValue("Battery Meter")
+                Key.Close()
             End If
         End If
         Me.Close()
